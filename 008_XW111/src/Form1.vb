@@ -7,7 +7,7 @@ Imports XWBoardNet.XWBoard
 ''' </summary>
 Public Class Form1
 
-    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO0x55.Click
         Dim u32Value As UInt32 = 0
         Try
             ' Base 16 parsing accepts an optional "0x" prefix, so the default "0xFFFF" parses as
@@ -36,7 +36,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox0_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox0_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox0.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox0.Checked = True Then
             ' The bit follows the box's Checked value (1 when checked, 0 when not). The readback
@@ -49,7 +49,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox1.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox1.Checked = True Then
             XWB_WriteDOBit(16, 1, 1)
@@ -60,7 +60,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox2_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox2_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox2.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox2.Checked = True Then
             XWB_WriteDOBit(16, 2, 1)
@@ -71,7 +71,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox3_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox3_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox3.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox3.Checked = True Then
             XWB_WriteDOBit(16, 3, 1)
@@ -82,7 +82,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox4_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox4_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox4.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox4.Checked = True Then
             XWB_WriteDOBit(16, 4, 1)
@@ -93,7 +93,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox5_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox5_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox5.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox5.Checked = True Then
             XWB_WriteDOBit(16, 5, 1)
@@ -104,7 +104,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox6_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox6_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox6.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox6.Checked = True Then
             XWB_WriteDOBit(16, 6, 1)
@@ -115,7 +115,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox7_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox7_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox7.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox7.Checked = True Then
             XWB_WriteDOBit(16, 7, 1)
@@ -131,7 +131,7 @@ Public Class Form1
     ''' bit 15, which matches the "ch" captions in the designer. Keep the bit index and the caption
     ''' in step, not the control name.
     ''' </summary>
-    Private Sub checkBox15_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox15_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox15.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox15.Checked = True Then
             XWB_WriteDOBit(16, 8, 1)
@@ -142,7 +142,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox14_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox14_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox14.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox14.Checked = True Then
             XWB_WriteDOBit(16, 9, 1)
@@ -153,7 +153,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox13_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox13_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox13.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox13.Checked = True Then
             XWB_WriteDOBit(16, 10, 1)
@@ -164,7 +164,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox12_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox12_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox12.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox12.Checked = True Then
             XWB_WriteDOBit(16, 11, 1)
@@ -175,7 +175,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox11_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox11_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox11.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox11.Checked = True Then
             XWB_WriteDOBit(16, 12, 1)
@@ -186,7 +186,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox10_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox10_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox10.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox10.Checked = True Then
             XWB_WriteDOBit(16, 13, 1)
@@ -197,7 +197,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox9_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox9_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox9.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox9.Checked = True Then
             XWB_WriteDOBit(16, 14, 1)
@@ -208,7 +208,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox8_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub checkBox8_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox8.CheckStateChanged
         Dim u32Value As UInt32 = 0
         If checkBox8.Checked = True Then
             XWB_WriteDOBit(16, 15, 1)
@@ -219,7 +219,7 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Runs before any output write in this form.
         XWB_Init(0)
         textBox1.Text = "DO Readback=0x0"
