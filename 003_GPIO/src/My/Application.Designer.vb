@@ -1,0 +1,11 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        'Form1 is the main form: the application runs until it closes.
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.GPIO.Form1
+        End Sub
+    End Class
+End Namespace
