@@ -45,6 +45,12 @@ Module FormDriver
         Return message
     End Function
 
+    ''' <summary>Reads the DI lines through the DI panel of 002, 006 and 007.</summary>
+    Function ReadDi(ByVal form As Form) As String
+        Click(form, "button1")
+        Return Find(Of TextBox)(form, "textBox2").Text
+    End Function
+
     ''' <summary>Reads the AI channel through the analog panel of 002, 006 and 007.</summary>
     Function ReadAi(ByVal form As Form, ByVal channel As Integer) As String
         Find(Of ComboBox)(form, "comboBoxAiCh").SelectedIndex = channel

@@ -54,11 +54,9 @@ Public Class XW304DemoTests
     Public Sub ReadDiShowsFourBitsFlippedWhenReversed()
         Environment.SetEnvironmentVariable("XWB_DI", "3")
         Using form = Open(Of Form1)()
-            Click(form, "button1")
-            Assert.Equal("DI Readback=3", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=3", ReadDi(form))
             Check(form, "checkBox4")
-            Click(form, "button1")
-            Assert.Equal("DI Readback=C", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=C", ReadDi(form))
         End Using
     End Sub
 

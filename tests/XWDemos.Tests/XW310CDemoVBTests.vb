@@ -49,11 +49,9 @@ Public Class XW310CDemoVBTests
     Public Sub ReadDiShowsThreeBitsFlippedWhenReversed()
         Environment.SetEnvironmentVariable("XWB_DI", "6")
         Using form = Open(Of Form1)()
-            Click(form, "button1")
-            Assert.Equal("DI Readback=6", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=6", ReadDi(form))
             Check(form, "checkBox4")
-            Click(form, "button1")
-            Assert.Equal("DI Readback=1", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=1", ReadDi(form))
         End Using
     End Sub
 

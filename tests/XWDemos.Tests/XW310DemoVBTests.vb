@@ -63,11 +63,9 @@ Public Class XW310DemoVBTests
     Public Sub ReadDiShowsThreeBitsFlippedWhenReversed()
         Environment.SetEnvironmentVariable("XWB_DI", "5")
         Using form = Open(Of Form1)()
-            Click(form, "button1")
-            Assert.Equal("DI Readback=5", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=5", ReadDi(form))
             Check(form, "checkBox4")
-            Click(form, "button1")
-            Assert.Equal("DI Readback=2", Find(Of TextBox)(form, "textBox2").Text)
+            Assert.Equal("DI Readback=2", ReadDi(form))
         End Using
     End Sub
 
