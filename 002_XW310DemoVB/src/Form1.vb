@@ -26,7 +26,7 @@ Public Class Form1
         Else
             XWBoardNet.XWBoard.XWB_WriteDOBit(3, 0, 0)
         End If
-        XWBoardNet.XWBoard.XWB_ReadDO(4, DO_Readback)
+        XWBoardNet.XWBoard.XWB_ReadDO(3, DO_Readback)
         textBox1.Text = "DO Readback=" + DO_Readback.ToString("X")
     End Sub
 
@@ -37,7 +37,7 @@ Public Class Form1
         Else
             XWBoardNet.XWBoard.XWB_WriteDOBit(3, 1, 0)
         End If
-        XWBoardNet.XWBoard.XWB_ReadDO(4, dwValue)
+        XWBoardNet.XWBoard.XWB_ReadDO(3, dwValue)
         textBox1.Text = "DO Readback=" + dwValue.ToString("X")
     End Sub
 
@@ -92,8 +92,14 @@ Public Class Form1
 
     Private Sub button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         Dim fValue As Single = 0.0
-        ' Double.Parse throws on empty or non-numeric text, and the result is narrowed to Single.
-        fValue = Double.Parse(tBxAoValue.Text)
+        ' Empty or non-numeric text shows "Error Value" and writes nothing; the result is
+        ' narrowed to Single.
+        Try
+            fValue = Double.Parse(tBxAoValue.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error Value")
+            Exit Sub
+        End Try
         '取得索引
         Dim iChannel As Integer
         iChannel = comboBoxAoCh.SelectedIndex

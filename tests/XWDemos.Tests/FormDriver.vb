@@ -30,6 +30,11 @@ Module FormDriver
     ''' box keeps it in msgbox_text), or Nothing when the click showed none.
     ''' </summary>
     Function ClickAndAnswer(ByVal form As Form, ByVal button As String) As String
+        Return Answer(Sub() Click(form, button))
+    End Function
+
+    ''' <summary>Runs action and closes the modal message box it shows; returns its text, as ClickAndAnswer.</summary>
+    Function Answer(ByVal action As Action) As String
         Dim message As String = Nothing
         Using closer As New Timer() With {.Interval = 50}
             AddHandler closer.Tick,
@@ -40,7 +45,7 @@ Module FormDriver
                     box.Close()
                 End Sub
             closer.Start()
-            Click(form, button)
+            action()
         End Using
         Return message
     End Function
@@ -58,10 +63,11 @@ Module FormDriver
         Return Find(Of TextBox)(form, "txbAiValue").Text
     End Function
 
-    Sub WriteAo(ByVal form As Form, ByVal volts As String)
+    ''' <summary>Writes the volts through the analog panel; returns the message box text, as ClickAndAnswer.</summary>
+    Function WriteAo(ByVal form As Form, ByVal volts As String) As String
         Find(Of TextBox)(form, "tBxAoValue").Text = volts
-        Click(form, "button3")
-    End Sub
+        Return ClickAndAnswer(form, "button3")
+    End Function
 
     ''' <summary>What the board stand-in writes to standard error while action runs.</summary>
     Function ErrorOutput(ByVal action As Action) As String

@@ -86,6 +86,8 @@ Public Class XW310DemoVBTests
             WriteAo(form, "2.5")
             Assert.Equal("2.5", ReadAi(form, 1))
             Assert.Equal("0", ReadAi(form, 0))
+            Assert.Equal("Error Value", WriteAo(form, ""))
+            Assert.Equal("2.5", ReadAi(form, 1))
         End Using
     End Sub
 End Class
