@@ -60,7 +60,7 @@ Public Class Form1
             XWBoardNet.XWBoard.XWB_WriteDOBit(3, 0, 0)
         End If
 
-        XWBoardNet.XWBoard.XWB_ReadDO(4, dwDOReadBack)
+        XWBoardNet.XWBoard.XWB_ReadDO(3, dwDOReadBack)
         Me.textBox1.Text = "DO Readback=" + dwDOReadBack.ToString("X")
     End Sub
 
@@ -72,7 +72,7 @@ Public Class Form1
             XWBoardNet.XWBoard.XWB_WriteDOBit(3, 1, 0)
         End If
 
-        XWBoardNet.XWBoard.XWB_ReadDO(4, dwDOReadBack)
+        XWBoardNet.XWBoard.XWB_ReadDO(3, dwDOReadBack)
         Me.textBox1.Text = "DO Readback=" + dwDOReadBack.ToString("X")
     End Sub
 
@@ -139,7 +139,12 @@ Public Class Form1
 
     Private Sub button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         Dim fAiOutValue As Single = 0
-        fAiOutValue = CSng(Double.Parse(Me.tBxAoValue.Text))
+        Try
+            fAiOutValue = CSng(Double.Parse(Me.tBxAoValue.Text))
+        Catch ex As Exception
+            MessageBox.Show("Error Value")
+            Exit Sub
+        End Try
         Dim iCh As Integer = Me.comboBoxAoCh.SelectedIndex
 
         XW310C_AnalogOut(iCh, fAiOutValue)

@@ -78,6 +78,8 @@ Public Class XW310CDemoVBTests
             Find(Of ComboBox)(form, "comboBoxAoCh").SelectedIndex = 0
             WriteAo(form, "1.25")
             Assert.Equal("1.25", ReadAi(form, 0))
+            Assert.Equal("Error Value", WriteAo(form, "abc"))
+            Assert.Equal("1.25", ReadAi(form, 0))
         End Using
     End Sub
 End Class
