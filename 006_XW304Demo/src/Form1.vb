@@ -38,7 +38,7 @@ Public Class Form1
             ' below 16 fit the four DO bits. Text that is not hex throws, which shows "Error
             ' Value", but the readback below still runs.
             If Convert.ToUInt32(Me.txtBDoValue.Text, 16) < 16 Then
-                XWB_WriteDO(8, Convert.ToUInt32(Me.txtBDoValue.Text, 16))
+                XWB_WriteDO(8 \ 2, Convert.ToUInt32(Me.txtBDoValue.Text, 16))
             Else
                 MessageBox.Show("The XW304 only have 4 DO.")
                 ' Puts the box back to the mask with all four outputs on.
@@ -127,8 +127,14 @@ Public Class Form1
         'analog out
         Dim fValue As Single = 0.0F
 
-        ' Double.Parse uses the current culture's decimal separator.
-        fValue = CSng(Double.Parse(tBxAoValue.Text))
+        ' Double.Parse uses the current culture's decimal separator. Empty or non-numeric text
+        ' shows "Error Value" and writes nothing.
+        Try
+            fValue = CSng(Double.Parse(tBxAoValue.Text))
+        Catch ex As Exception
+            MessageBox.Show("Error Value")
+            Exit Sub
+        End Try
         XW304_AnalogOut(fValue)
     End Sub
 

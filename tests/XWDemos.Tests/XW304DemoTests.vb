@@ -74,6 +74,8 @@ Public Class XW304DemoTests
         Using form = Open(Of Form1)()
             WriteAo(form, "3.25")
             Assert.Equal("3.25", ReadAi(form, 0))
+            Assert.Equal("Error Value", WriteAo(form, ""))
+            Assert.Equal("3.25", ReadAi(form, 0))
         End Using
     End Sub
 End Class
