@@ -48,9 +48,15 @@ Public Class Form1
 
     Private Sub checkBox1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox1.CheckStateChanged
         If (checkBox1.Checked) = True Then
-            ' The last argument 1 starts the signal. Convert.ToInt16 throws on empty or
-            ' non-numeric text and on values above 32767, so a frequency of 40000 fails here.
-            setGPIO_PWM(Convert.ToInt16(cmbPWM.Text), Convert.ToInt16(txbFrequency.Text), Convert.ToInt16(txbDuty.Text), 1)
+            ' The last argument 1 starts the signal. Empty or non-numeric text shows "Error Value"
+            ' and clears the box again.
+            Try
+                setGPIO_PWM(Convert.ToInt16(cmbPWM.Text), Convert.ToInt32(txbFrequency.Text), Convert.ToInt16(txbDuty.Text), 1)
+            Catch ex As Exception
+                MessageBox.Show("Error Value")
+                checkBox1.Checked = False
+                Exit Sub
+            End Try
             ' Clearing OFF makes the pair act like radio buttons. Its handler ignores the
             ' unchecked state, so setGPIO_PWM is not called again.
             checkBox2.Checked = False
@@ -59,7 +65,13 @@ Public Class Form1
 
     Private Sub checkBox2_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox2.CheckStateChanged
         If (checkBox2.Checked) = True Then
-            setGPIO_PWM(Convert.ToInt16(cmbPWM.Text), Convert.ToInt16(txbFrequency.Text), Convert.ToInt16(txbDuty.Text), 0)
+            Try
+                setGPIO_PWM(Convert.ToInt16(cmbPWM.Text), Convert.ToInt32(txbFrequency.Text), Convert.ToInt16(txbDuty.Text), 0)
+            Catch ex As Exception
+                MessageBox.Show("Error Value")
+                checkBox2.Checked = False
+                Exit Sub
+            End Try
             checkBox1.Checked = False
         End If
     End Sub

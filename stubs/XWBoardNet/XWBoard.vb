@@ -94,7 +94,7 @@ Public Class XWBoard
         Report("setGPIO11_ClockOut: 48MHz {0}", If(clockOut = 1, "on", "off"))
     End Sub
 
-    Public Shared Sub setGPIO_PWM(ByVal pwm As Short, ByVal frequency As Short, ByVal duty As Short, ByVal onOff As Integer)
+    Public Shared Sub setGPIO_PWM(ByVal pwm As Short, ByVal frequency As Integer, ByVal duty As Short, ByVal onOff As Integer)
         pwms(pwm) = String.Format("{0} Hz, duty {1}, {2}", frequency, duty, If(onOff = 1, "on", "off"))
         Report("setGPIO_PWM {0}: {1}", pwm, pwms(pwm))
     End Sub

@@ -66,6 +66,13 @@ Public Class GPIOTests
             Assert.False(Find(Of CheckBox)(form, "checkBox2").Checked)
             Assert.Contains("setGPIO_PWM 17: 2000 Hz, duty 30, off", ErrorOutput(Sub() Check(form, "checkBox2")))
             Assert.False(Find(Of CheckBox)(form, "checkBox1").Checked)
+
+            Find(Of TextBox)(form, "txbFrequency").Text = "40000"
+            Assert.Contains("setGPIO_PWM 17: 40000 Hz, duty 30, on", ErrorOutput(Sub() Check(form, "checkBox1")))
+            Find(Of TextBox)(form, "txbFrequency").Text = ""
+            Assert.Equal("Error Value", Answer(Sub() Check(form, "checkBox2")))
+            Assert.False(Find(Of CheckBox)(form, "checkBox2").Checked)
+            Assert.True(Find(Of CheckBox)(form, "checkBox1").Checked)
         End Using
     End Sub
 End Class
