@@ -38,7 +38,7 @@ Public Class Form1
             ' below 16 fit the four DO bits. Text that is not hex throws, which shows "Error
             ' Value", but the readback below still runs.
             If Convert.ToUInt32(Me.txtBDoValue.Text, 16) < 16 Then
-                XWB_WriteDO(8 \ 2, Convert.ToUInt32(Me.txtBDoValue.Text, 16))
+                XWB_WriteDO(4, Convert.ToUInt32(Me.txtBDoValue.Text, 16))
             Else
                 MessageBox.Show("The XW304 only have 4 DO.")
                 ' Puts the box back to the mask with all four outputs on.
@@ -47,7 +47,7 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Error Value")
         End Try
-        XWB_ReadDO(8 \ 2, dwDO)
+        XWB_ReadDO(4, dwDO)
         textBox1.Text = ("DO Readback=" & dwDO.ToString("X"))
     End Sub
 
@@ -59,11 +59,11 @@ Public Class Form1
         Dim dwDO As UInt32 = 0
 
         If (Me.checkBox0.Checked) Then
-            XWB_WriteDOBit(8 \ 2, 0, 1)
+            XWB_WriteDOBit(4, 0, 1)
         Else
-            XWB_WriteDOBit(8 \ 2, 0, 0)
+            XWB_WriteDOBit(4, 0, 0)
         End If
-        XWB_ReadDO(8 \ 2, dwDO)
+        XWB_ReadDO(4, dwDO)
         textBox1.Text = ("DO Readback=" & dwDO.ToString("X"))
     End Sub
 
@@ -71,11 +71,11 @@ Public Class Form1
         Dim dwDO As UInt32 = 0
 
         If (Me.checkBox1.Checked) Then
-            XWB_WriteDOBit(8 \ 2, 1, 1)
+            XWB_WriteDOBit(4, 1, 1)
         Else
-            XWB_WriteDOBit(8 \ 2, 1, 0)
+            XWB_WriteDOBit(4, 1, 0)
         End If
-        XWB_ReadDO(8 \ 2, dwDO)
+        XWB_ReadDO(4, dwDO)
         textBox1.Text = ("DO Readback=" & dwDO.ToString("X"))
     End Sub
 
@@ -83,11 +83,11 @@ Public Class Form1
         Dim dwDO As UInt32 = 0
 
         If (Me.checkBox2.Checked) Then
-            XWB_WriteDOBit(8 \ 2, 2, 1)
+            XWB_WriteDOBit(4, 2, 1)
         Else
-            XWB_WriteDOBit(8 \ 2, 2, 0)
+            XWB_WriteDOBit(4, 2, 0)
         End If
-        XWB_ReadDO(8 \ 2, dwDO)
+        XWB_ReadDO(4, dwDO)
         textBox1.Text = ("DO Readback=" & dwDO.ToString("X"))
     End Sub
 
@@ -95,11 +95,11 @@ Public Class Form1
         Dim dwDO As UInt32 = 0
 
         If (Me.checkBox3.Checked) Then
-            XWB_WriteDOBit(8 \ 2, 3, 1)
+            XWB_WriteDOBit(4, 3, 1)
         Else
-            XWB_WriteDOBit(8 \ 2, 3, 0)
+            XWB_WriteDOBit(4, 3, 0)
         End If
-        XWB_ReadDO(8 \ 2, dwDO)
+        XWB_ReadDO(4, dwDO)
         textBox1.Text = ("DO Readback=" & dwDO.ToString("X"))
     End Sub
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
