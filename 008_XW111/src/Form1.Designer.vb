@@ -19,14 +19,14 @@ Partial Class Form1
     '不要使用代码编辑器修改它。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.checkBox8 = New System.Windows.Forms.CheckBox()
-        Me.checkBox9 = New System.Windows.Forms.CheckBox()
-        Me.checkBox10 = New System.Windows.Forms.CheckBox()
-        Me.checkBox11 = New System.Windows.Forms.CheckBox()
-        Me.checkBox12 = New System.Windows.Forms.CheckBox()
-        Me.checkBox13 = New System.Windows.Forms.CheckBox()
-        Me.checkBox14 = New System.Windows.Forms.CheckBox()
         Me.checkBox15 = New System.Windows.Forms.CheckBox()
+        Me.checkBox14 = New System.Windows.Forms.CheckBox()
+        Me.checkBox13 = New System.Windows.Forms.CheckBox()
+        Me.checkBox12 = New System.Windows.Forms.CheckBox()
+        Me.checkBox11 = New System.Windows.Forms.CheckBox()
+        Me.checkBox10 = New System.Windows.Forms.CheckBox()
+        Me.checkBox9 = New System.Windows.Forms.CheckBox()
+        Me.checkBox8 = New System.Windows.Forms.CheckBox()
         Me.checkBox7 = New System.Windows.Forms.CheckBox()
         Me.checkBox6 = New System.Windows.Forms.CheckBox()
         Me.checkBox5 = New System.Windows.Forms.CheckBox()
@@ -41,69 +41,69 @@ Partial Class Form1
         Me.btnWriteDO0x55 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'checkBox8
+        'checkBox15
         '
-        Me.checkBox8.Location = New System.Drawing.Point(207, 157)
-        Me.checkBox8.Name = "checkBox8"
-        Me.checkBox8.Size = New System.Drawing.Size(73, 21)
-        Me.checkBox8.TabIndex = 109
-        Me.checkBox8.Text = "ch15"
-        '
-        'checkBox9
-        '
-        Me.checkBox9.Location = New System.Drawing.Point(140, 155)
-        Me.checkBox9.Name = "checkBox9"
-        Me.checkBox9.Size = New System.Drawing.Size(67, 21)
-        Me.checkBox9.TabIndex = 108
-        Me.checkBox9.Text = "ch14"
-        '
-        'checkBox10
-        '
-        Me.checkBox10.Location = New System.Drawing.Point(73, 155)
-        Me.checkBox10.Name = "checkBox10"
-        Me.checkBox10.Size = New System.Drawing.Size(69, 21)
-        Me.checkBox10.TabIndex = 107
-        Me.checkBox10.Text = "ch13"
-        '
-        'checkBox11
-        '
-        Me.checkBox11.Location = New System.Drawing.Point(3, 155)
-        Me.checkBox11.Name = "checkBox11"
-        Me.checkBox11.Size = New System.Drawing.Size(64, 21)
-        Me.checkBox11.TabIndex = 106
-        Me.checkBox11.Text = "ch12"
-        '
-        'checkBox12
-        '
-        Me.checkBox12.Location = New System.Drawing.Point(207, 130)
-        Me.checkBox12.Name = "checkBox12"
-        Me.checkBox12.Size = New System.Drawing.Size(73, 21)
-        Me.checkBox12.TabIndex = 105
-        Me.checkBox12.Text = "ch11"
-        '
-        'checkBox13
-        '
-        Me.checkBox13.Location = New System.Drawing.Point(140, 128)
-        Me.checkBox13.Name = "checkBox13"
-        Me.checkBox13.Size = New System.Drawing.Size(67, 21)
-        Me.checkBox13.TabIndex = 104
-        Me.checkBox13.Text = "ch10"
+        Me.checkBox15.Location = New System.Drawing.Point(207, 157)
+        Me.checkBox15.Name = "checkBox15"
+        Me.checkBox15.Size = New System.Drawing.Size(73, 21)
+        Me.checkBox15.TabIndex = 109
+        Me.checkBox15.Text = "ch15"
         '
         'checkBox14
         '
-        Me.checkBox14.Location = New System.Drawing.Point(73, 128)
+        Me.checkBox14.Location = New System.Drawing.Point(140, 155)
         Me.checkBox14.Name = "checkBox14"
-        Me.checkBox14.Size = New System.Drawing.Size(69, 21)
-        Me.checkBox14.TabIndex = 103
-        Me.checkBox14.Text = "ch9"
+        Me.checkBox14.Size = New System.Drawing.Size(67, 21)
+        Me.checkBox14.TabIndex = 108
+        Me.checkBox14.Text = "ch14"
         '
-        'checkBox15
+        'checkBox13
         '
-        Me.checkBox15.Location = New System.Drawing.Point(3, 128)
-        Me.checkBox15.Name = "checkBox15"
-        Me.checkBox15.Size = New System.Drawing.Size(64, 21)
-        Me.checkBox15.TabIndex = 102
-        Me.checkBox15.Text = "ch8"
+        Me.checkBox13.Location = New System.Drawing.Point(73, 155)
+        Me.checkBox13.Name = "checkBox13"
+        Me.checkBox13.Size = New System.Drawing.Size(69, 21)
+        Me.checkBox13.TabIndex = 107
+        Me.checkBox13.Text = "ch13"
+        '
+        'checkBox12
+        '
+        Me.checkBox12.Location = New System.Drawing.Point(3, 155)
+        Me.checkBox12.Name = "checkBox12"
+        Me.checkBox12.Size = New System.Drawing.Size(64, 21)
+        Me.checkBox12.TabIndex = 106
+        Me.checkBox12.Text = "ch12"
+        '
+        'checkBox11
+        '
+        Me.checkBox11.Location = New System.Drawing.Point(207, 130)
+        Me.checkBox11.Name = "checkBox11"
+        Me.checkBox11.Size = New System.Drawing.Size(73, 21)
+        Me.checkBox11.TabIndex = 105
+        Me.checkBox11.Text = "ch11"
+        '
+        'checkBox10
+        '
+        Me.checkBox10.Location = New System.Drawing.Point(140, 128)
+        Me.checkBox10.Name = "checkBox10"
+        Me.checkBox10.Size = New System.Drawing.Size(67, 21)
+        Me.checkBox10.TabIndex = 104
+        Me.checkBox10.Text = "ch10"
+        '
+        'checkBox9
+        '
+        Me.checkBox9.Location = New System.Drawing.Point(73, 128)
+        Me.checkBox9.Name = "checkBox9"
+        Me.checkBox9.Size = New System.Drawing.Size(69, 21)
+        Me.checkBox9.TabIndex = 103
+        Me.checkBox9.Text = "ch9"
+        '
+        'checkBox8
+        '
+        Me.checkBox8.Location = New System.Drawing.Point(3, 128)
+        Me.checkBox8.Name = "checkBox8"
+        Me.checkBox8.Size = New System.Drawing.Size(64, 21)
+        Me.checkBox8.TabIndex = 102
+        Me.checkBox8.Text = "ch8"
         '
         'checkBox7
         '
@@ -205,14 +205,14 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(291, 210)
-        Me.Controls.Add(Me.checkBox8)
-        Me.Controls.Add(Me.checkBox9)
-        Me.Controls.Add(Me.checkBox10)
-        Me.Controls.Add(Me.checkBox11)
-        Me.Controls.Add(Me.checkBox12)
-        Me.Controls.Add(Me.checkBox13)
-        Me.Controls.Add(Me.checkBox14)
         Me.Controls.Add(Me.checkBox15)
+        Me.Controls.Add(Me.checkBox14)
+        Me.Controls.Add(Me.checkBox13)
+        Me.Controls.Add(Me.checkBox12)
+        Me.Controls.Add(Me.checkBox11)
+        Me.Controls.Add(Me.checkBox10)
+        Me.Controls.Add(Me.checkBox9)
+        Me.Controls.Add(Me.checkBox8)
         Me.Controls.Add(Me.checkBox7)
         Me.Controls.Add(Me.checkBox6)
         Me.Controls.Add(Me.checkBox5)
@@ -231,14 +231,14 @@ Partial Class Form1
 
     End Sub
 
-    Private WithEvents checkBox8 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox9 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox10 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox11 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox12 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox13 As System.Windows.Forms.CheckBox
-    Private WithEvents checkBox14 As System.Windows.Forms.CheckBox
     Private WithEvents checkBox15 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox14 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox13 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox12 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox11 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox10 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox9 As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox8 As System.Windows.Forms.CheckBox
     Private WithEvents checkBox7 As System.Windows.Forms.CheckBox
     Private WithEvents checkBox6 As System.Windows.Forms.CheckBox
     Private WithEvents checkBox5 As System.Windows.Forms.CheckBox

@@ -126,14 +126,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    ''' <summary>
-    ''' From ch8 up, the box numbers run the other way: checkBox15 drives bit 8 and checkBox8 drives
-    ''' bit 15, which matches the "ch" captions in the designer. Keep the bit index and the caption
-    ''' in step, not the control name.
-    ''' </summary>
-    Private Sub checkBox15_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox15.CheckStateChanged
+    Private Sub checkBox8_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox8.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox15.Checked = True Then
+        If checkBox8.Checked = True Then
             XWB_WriteDOBit(16, 8, 1)
         Else
             XWB_WriteDOBit(16, 8, 0)
@@ -142,9 +137,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox14_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox14.CheckStateChanged
+    Private Sub checkBox9_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox9.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox14.Checked = True Then
+        If checkBox9.Checked = True Then
             XWB_WriteDOBit(16, 9, 1)
         Else
             XWB_WriteDOBit(16, 9, 0)
@@ -153,9 +148,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox13_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox13.CheckStateChanged
+    Private Sub checkBox10_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox10.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox13.Checked = True Then
+        If checkBox10.Checked = True Then
             XWB_WriteDOBit(16, 10, 1)
         Else
             XWB_WriteDOBit(16, 10, 0)
@@ -164,9 +159,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox12_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox12.CheckStateChanged
+    Private Sub checkBox11_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox11.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox12.Checked = True Then
+        If checkBox11.Checked = True Then
             XWB_WriteDOBit(16, 11, 1)
         Else
             XWB_WriteDOBit(16, 11, 0)
@@ -175,9 +170,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox11_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox11.CheckStateChanged
+    Private Sub checkBox12_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox12.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox11.Checked = True Then
+        If checkBox12.Checked = True Then
             XWB_WriteDOBit(16, 12, 1)
         Else
             XWB_WriteDOBit(16, 12, 0)
@@ -186,9 +181,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox10_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox10.CheckStateChanged
+    Private Sub checkBox13_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox13.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox10.Checked = True Then
+        If checkBox13.Checked = True Then
             XWB_WriteDOBit(16, 13, 1)
         Else
             XWB_WriteDOBit(16, 13, 0)
@@ -197,9 +192,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox9_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox9.CheckStateChanged
+    Private Sub checkBox14_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox14.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox9.Checked = True Then
+        If checkBox14.Checked = True Then
             XWB_WriteDOBit(16, 14, 1)
         Else
             XWB_WriteDOBit(16, 14, 0)
@@ -208,9 +203,9 @@ Public Class Form1
         textBox1.Text = "DO Readback=" + u32Value.ToString("X")
     End Sub
 
-    Private Sub checkBox8_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox8.CheckStateChanged
+    Private Sub checkBox15_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox15.CheckStateChanged
         Dim u32Value As UInt32 = 0
-        If checkBox8.Checked = True Then
+        If checkBox15.Checked = True Then
             XWB_WriteDOBit(16, 15, 1)
         Else
             XWB_WriteDOBit(16, 15, 0)
