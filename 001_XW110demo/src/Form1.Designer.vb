@@ -21,7 +21,7 @@ Partial Class Form1
     Private Sub InitializeComponent()
         Me.ckbReverse = New System.Windows.Forms.CheckBox
         Me.textBox1 = New System.Windows.Forms.TextBox
-        Me.btnWriteDO0x55 = New System.Windows.Forms.Button
+        Me.btnReadDI = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'ckbReverse
@@ -39,13 +39,13 @@ Partial Class Form1
         Me.textBox1.Size = New System.Drawing.Size(174, 23)
         Me.textBox1.TabIndex = 64
         '
-        'btnWriteDO0x55
+        'btnReadDI
         '
-        Me.btnWriteDO0x55.Location = New System.Drawing.Point(2, 6)
-        Me.btnWriteDO0x55.Name = "btnWriteDO0x55"
-        Me.btnWriteDO0x55.Size = New System.Drawing.Size(97, 25)
-        Me.btnWriteDO0x55.TabIndex = 63
-        Me.btnWriteDO0x55.Text = "Read Di"
+        Me.btnReadDI.Location = New System.Drawing.Point(2, 6)
+        Me.btnReadDI.Name = "btnReadDI"
+        Me.btnReadDI.Size = New System.Drawing.Size(97, 25)
+        Me.btnReadDI.TabIndex = 63
+        Me.btnReadDI.Text = "Read Di"
         '
         'Form1
         '
@@ -55,7 +55,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(193, 63)
         Me.Controls.Add(Me.ckbReverse)
         Me.Controls.Add(Me.textBox1)
-        Me.Controls.Add(Me.btnWriteDO0x55)
+        Me.Controls.Add(Me.btnReadDI)
         Me.Name = "Form1"
         Me.Text = "XW110_demo_VB"
         Me.ResumeLayout(False)
@@ -63,6 +63,6 @@ Partial Class Form1
     End Sub
     Private WithEvents ckbReverse As System.Windows.Forms.CheckBox
     Private WithEvents textBox1 As System.Windows.Forms.TextBox
-    Private WithEvents btnWriteDO0x55 As System.Windows.Forms.Button
+    Private WithEvents btnReadDI As System.Windows.Forms.Button
 
 End Class

@@ -20,7 +20,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub btnWriteDO0x55_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnWriteDO0x55.Click
+    Private Sub btnReadDI_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReadDI.Click
         Dim dwDI As UInteger = &H0UI
         XWBoard.XWB_ReadDI(16, dwDI)
         reverse(dwDI)

@@ -28,7 +28,7 @@ Partial Class Form1
         Me.checkBox0 = New System.Windows.Forms.CheckBox()
         Me.txbAiValue = New System.Windows.Forms.TextBox()
         Me.label1 = New System.Windows.Forms.Label()
-        Me.btnWriteDO0x55 = New System.Windows.Forms.Button()
+        Me.btnWriteDO = New System.Windows.Forms.Button()
         Me.panel3 = New System.Windows.Forms.Panel()
         Me.textBox1 = New System.Windows.Forms.TextBox()
         Me.checkBox2 = New System.Windows.Forms.CheckBox()
@@ -122,13 +122,13 @@ Partial Class Form1
         Me.label1.Size = New System.Drawing.Size(97, 22)
         Me.label1.Text = "Single channel"
         '
-        'btnWriteDO0x55
+        'btnWriteDO
         '
-        Me.btnWriteDO0x55.Location = New System.Drawing.Point(3, 25)
-        Me.btnWriteDO0x55.Name = "btnWriteDO0x55"
-        Me.btnWriteDO0x55.Size = New System.Drawing.Size(97, 23)
-        Me.btnWriteDO0x55.TabIndex = 67
-        Me.btnWriteDO0x55.Text = "Write DO"
+        Me.btnWriteDO.Location = New System.Drawing.Point(3, 25)
+        Me.btnWriteDO.Name = "btnWriteDO"
+        Me.btnWriteDO.Size = New System.Drawing.Size(97, 23)
+        Me.btnWriteDO.TabIndex = 67
+        Me.btnWriteDO.Text = "Write DO"
         '
         'panel3
         '
@@ -140,7 +140,7 @@ Partial Class Form1
         Me.panel3.Controls.Add(Me.txtBDoValue)
         Me.panel3.Controls.Add(Me.checkBox0)
         Me.panel3.Controls.Add(Me.label1)
-        Me.panel3.Controls.Add(Me.btnWriteDO0x55)
+        Me.panel3.Controls.Add(Me.btnWriteDO)
         Me.panel3.Location = New System.Drawing.Point(3, 3)
         Me.panel3.Name = "panel3"
         Me.panel3.Size = New System.Drawing.Size(263, 133)
@@ -322,7 +322,7 @@ Partial Class Form1
     Private WithEvents checkBox0 As System.Windows.Forms.CheckBox
     Private WithEvents txbAiValue As System.Windows.Forms.TextBox
     Private WithEvents label1 As System.Windows.Forms.Label
-    Private WithEvents btnWriteDO0x55 As System.Windows.Forms.Button
+    Private WithEvents btnWriteDO As System.Windows.Forms.Button
     Private WithEvents panel3 As System.Windows.Forms.Panel
     Private WithEvents textBox1 As System.Windows.Forms.TextBox
     Private WithEvents checkBox2 As System.Windows.Forms.CheckBox

@@ -106,7 +106,7 @@ Public Class Form1
         XW310_AnalogOut(iChannel, fValue)
     End Sub
 
-    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO0x55.Click
+    Private Sub btnWriteDO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO.Click
         Dim dwValue As UInt32 = 0
         Try
             ' Base 16 parsing accepts the "0x" prefix, so the default "0x7" works; values of 8 or

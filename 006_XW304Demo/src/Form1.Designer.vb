@@ -35,7 +35,7 @@ Partial Class Form1
         Me.txtBDoValue = New System.Windows.Forms.TextBox
         Me.checkBox0 = New System.Windows.Forms.CheckBox
         Me.label1 = New System.Windows.Forms.Label
-        Me.btnWriteDO0x55 = New System.Windows.Forms.Button
+        Me.btnWriteDO = New System.Windows.Forms.Button
         Me.txbAiValue = New System.Windows.Forms.TextBox
         Me.panel2 = New System.Windows.Forms.Panel
         Me.label5 = New System.Windows.Forms.Label
@@ -125,7 +125,7 @@ Partial Class Form1
         Me.panel3.Controls.Add(Me.txtBDoValue)
         Me.panel3.Controls.Add(Me.checkBox0)
         Me.panel3.Controls.Add(Me.label1)
-        Me.panel3.Controls.Add(Me.btnWriteDO0x55)
+        Me.panel3.Controls.Add(Me.btnWriteDO)
         Me.panel3.Location = New System.Drawing.Point(7, 6)
         Me.panel3.Name = "panel3"
         Me.panel3.Size = New System.Drawing.Size(263, 133)
@@ -184,13 +184,13 @@ Partial Class Form1
         Me.label1.Size = New System.Drawing.Size(97, 22)
         Me.label1.Text = "Single channel"
         '
-        'btnWriteDO0x55
+        'btnWriteDO
         '
-        Me.btnWriteDO0x55.Location = New System.Drawing.Point(3, 25)
-        Me.btnWriteDO0x55.Name = "btnWriteDO0x55"
-        Me.btnWriteDO0x55.Size = New System.Drawing.Size(97, 23)
-        Me.btnWriteDO0x55.TabIndex = 67
-        Me.btnWriteDO0x55.Text = "Write DO"
+        Me.btnWriteDO.Location = New System.Drawing.Point(3, 25)
+        Me.btnWriteDO.Name = "btnWriteDO"
+        Me.btnWriteDO.Size = New System.Drawing.Size(97, 23)
+        Me.btnWriteDO.TabIndex = 67
+        Me.btnWriteDO.Text = "Write DO"
         '
         'txbAiValue
         '
@@ -317,7 +317,7 @@ Partial Class Form1
     Private WithEvents txtBDoValue As System.Windows.Forms.TextBox
     Private WithEvents checkBox0 As System.Windows.Forms.CheckBox
     Private WithEvents label1 As System.Windows.Forms.Label
-    Private WithEvents btnWriteDO0x55 As System.Windows.Forms.Button
+    Private WithEvents btnWriteDO As System.Windows.Forms.Button
     Private WithEvents txbAiValue As System.Windows.Forms.TextBox
     Private WithEvents panel2 As System.Windows.Forms.Panel
     Private WithEvents label5 As System.Windows.Forms.Label

@@ -30,7 +30,7 @@ Public Class Form1
             dwDI = dwDI Xor 15
         End If
     End Sub
-    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO0x55.Click
+    Private Sub btnWriteDO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO.Click
         Dim dwDO As UInt32 = 0
 
         Try

@@ -58,7 +58,7 @@ Partial Class Form1
         Me.label5 = New System.Windows.Forms.Label()
         Me.label8 = New System.Windows.Forms.Label()
         Me.panel3 = New System.Windows.Forms.Panel()
-        Me.btnWriteDO0x55 = New System.Windows.Forms.Button()
+        Me.btnWriteDO = New System.Windows.Forms.Button()
         Me.txbAiValue = New System.Windows.Forms.TextBox()
         Me.panel2 = New System.Windows.Forms.Panel()
         Me.panel4.SuspendLayout()
@@ -274,18 +274,18 @@ Partial Class Form1
         Me.panel3.Controls.Add(Me.txtBDoValue)
         Me.panel3.Controls.Add(Me.checkBox0)
         Me.panel3.Controls.Add(Me.label1)
-        Me.panel3.Controls.Add(Me.btnWriteDO0x55)
+        Me.panel3.Controls.Add(Me.btnWriteDO)
         Me.panel3.Location = New System.Drawing.Point(3, 4)
         Me.panel3.Name = "panel3"
         Me.panel3.Size = New System.Drawing.Size(263, 133)
         '
-        'btnWriteDO0x55
+        'btnWriteDO
         '
-        Me.btnWriteDO0x55.Location = New System.Drawing.Point(3, 25)
-        Me.btnWriteDO0x55.Name = "btnWriteDO0x55"
-        Me.btnWriteDO0x55.Size = New System.Drawing.Size(97, 23)
-        Me.btnWriteDO0x55.TabIndex = 67
-        Me.btnWriteDO0x55.Text = "Write DO"
+        Me.btnWriteDO.Location = New System.Drawing.Point(3, 25)
+        Me.btnWriteDO.Name = "btnWriteDO"
+        Me.btnWriteDO.Size = New System.Drawing.Size(97, 23)
+        Me.btnWriteDO.TabIndex = 67
+        Me.btnWriteDO.Text = "Write DO"
         '
         'txbAiValue
         '
@@ -352,7 +352,7 @@ Partial Class Form1
     Private WithEvents label5 As System.Windows.Forms.Label
     Private WithEvents label8 As System.Windows.Forms.Label
     Private WithEvents panel3 As System.Windows.Forms.Panel
-    Private WithEvents btnWriteDO0x55 As System.Windows.Forms.Button
+    Private WithEvents btnWriteDO As System.Windows.Forms.Button
     Private WithEvents txbAiValue As System.Windows.Forms.TextBox
     Private WithEvents panel2 As System.Windows.Forms.Panel
 

@@ -10,7 +10,7 @@ Public Class Form1
     Public Shared Function XW310C_GetAnanlogInType() As Boolean
     End Function
 
-    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO0x55.Click
+    Private Sub btnWriteDO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO.Click
         Dim dwDOReadBack As UInteger = 0
         Try
             ' Base 16 parsing accepts an optional "0x" prefix. Only 0 to 7 is written, one bit per

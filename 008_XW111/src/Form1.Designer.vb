@@ -38,7 +38,7 @@ Partial Class Form1
         Me.textBox1 = New System.Windows.Forms.TextBox()
         Me.checkBox0 = New System.Windows.Forms.CheckBox()
         Me.label1 = New System.Windows.Forms.Label()
-        Me.btnWriteDO0x55 = New System.Windows.Forms.Button()
+        Me.btnWriteDO = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'checkBox15
@@ -191,13 +191,13 @@ Partial Class Form1
         Me.label1.Size = New System.Drawing.Size(97, 22)
         Me.label1.Text = "Single channel"
         '
-        'btnWriteDO0x55
+        'btnWriteDO
         '
-        Me.btnWriteDO0x55.Location = New System.Drawing.Point(3, 3)
-        Me.btnWriteDO0x55.Name = "btnWriteDO0x55"
-        Me.btnWriteDO0x55.Size = New System.Drawing.Size(97, 45)
-        Me.btnWriteDO0x55.TabIndex = 91
-        Me.btnWriteDO0x55.Text = "Write DO"
+        Me.btnWriteDO.Location = New System.Drawing.Point(3, 3)
+        Me.btnWriteDO.Name = "btnWriteDO"
+        Me.btnWriteDO.Size = New System.Drawing.Size(97, 45)
+        Me.btnWriteDO.TabIndex = 91
+        Me.btnWriteDO.Text = "Write DO"
         '
         'Form1
         '
@@ -224,7 +224,7 @@ Partial Class Form1
         Me.Controls.Add(Me.textBox1)
         Me.Controls.Add(Me.checkBox0)
         Me.Controls.Add(Me.label1)
-        Me.Controls.Add(Me.btnWriteDO0x55)
+        Me.Controls.Add(Me.btnWriteDO)
         Me.Name = "Form1"
         Me.Text = "XW111_DO_VB_demo"
         Me.ResumeLayout(False)
@@ -250,6 +250,6 @@ Partial Class Form1
     Private WithEvents textBox1 As System.Windows.Forms.TextBox
     Private WithEvents checkBox0 As System.Windows.Forms.CheckBox
     Private WithEvents label1 As System.Windows.Forms.Label
-    Private WithEvents btnWriteDO0x55 As System.Windows.Forms.Button
+    Private WithEvents btnWriteDO As System.Windows.Forms.Button
 
 End Class

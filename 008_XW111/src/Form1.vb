@@ -7,7 +7,7 @@ Imports XWBoardNet.XWBoard
 ''' </summary>
 Public Class Form1
 
-    Private Sub btnWriteDO0x55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO0x55.Click
+    Private Sub btnWriteDO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDO.Click
         Dim u32Value As UInt32 = 0
         Try
             ' Base 16 parsing accepts an optional "0x" prefix, so the default "0xFFFF" parses as

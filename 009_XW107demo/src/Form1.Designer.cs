@@ -40,7 +40,7 @@ namespace XW107_demo
             this.textBox1 = new System.Windows.Forms.TextBox();
             this.checkBox0 = new System.Windows.Forms.CheckBox();
             this.label1 = new System.Windows.Forms.Label();
-            this.btnWriteDO0x55 = new System.Windows.Forms.Button();
+            this.btnWriteDO = new System.Windows.Forms.Button();
             this.SuspendLayout();
             // 
             // ckbReverse
@@ -145,14 +145,14 @@ namespace XW107_demo
             this.label1.Size = new System.Drawing.Size(97, 22);
             this.label1.Text = "Single channel";
             // 
-            // btnWriteDO0x55
+            // btnWriteDO
             // 
-            this.btnWriteDO0x55.Location = new System.Drawing.Point(9, 5);
-            this.btnWriteDO0x55.Name = "btnWriteDO0x55";
-            this.btnWriteDO0x55.Size = new System.Drawing.Size(97, 45);
-            this.btnWriteDO0x55.TabIndex = 48;
-            this.btnWriteDO0x55.Text = "Write DO";
-            this.btnWriteDO0x55.Click += new System.EventHandler(this.btnWriteDO0x55_Click);
+            this.btnWriteDO.Location = new System.Drawing.Point(9, 5);
+            this.btnWriteDO.Name = "btnWriteDO";
+            this.btnWriteDO.Size = new System.Drawing.Size(97, 45);
+            this.btnWriteDO.TabIndex = 48;
+            this.btnWriteDO.Text = "Write DO";
+            this.btnWriteDO.Click += new System.EventHandler(this.btnWriteDO_Click);
             // 
             // Form1
             // 
@@ -172,7 +172,7 @@ namespace XW107_demo
             this.Controls.Add(this.textBox1);
             this.Controls.Add(this.checkBox0);
             this.Controls.Add(this.label1);
-            this.Controls.Add(this.btnWriteDO0x55);
+            this.Controls.Add(this.btnWriteDO);
             this.Name = "Form1";
             this.Text = "XW107_DIO_demo";
             this.Load += new System.EventHandler(this.Form1_Load);
@@ -194,6 +194,6 @@ namespace XW107_demo
         private System.Windows.Forms.TextBox textBox1;
         private System.Windows.Forms.CheckBox checkBox0;
         private System.Windows.Forms.Label label1;
-        private System.Windows.Forms.Button btnWriteDO0x55;
+        private System.Windows.Forms.Button btnWriteDO;
     }
 }

@@ -24,7 +24,7 @@ namespace XW107_demo
             }
         }
 
-        private void btnWriteDO0x55_Click(object sender, EventArgs e)
+        private void btnWriteDO_Click(object sender, EventArgs e)
         {
             uint dwDo = 0;
             uint dwDi = 0;

@@ -41,7 +41,7 @@ namespace XW107demo.Tests
                     box.Close();
                 };
                 closer.Start();
-                Find<Button>(form, "btnWriteDO0x55").PerformClick();
+                Find<Button>(form, "btnWriteDO").PerformClick();
             }
             return message;
         }

@@ -15,11 +15,11 @@ Public Class XW110demoTests
     Public Sub ReadDiShowsTheLinesAndFlipsTheLow16WhenReversed()
         Environment.SetEnvironmentVariable("XWB_DI", "0x00F0")
         Using form = Open(Of Form1)()
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnReadDI")
             Assert.Equal("DI Readback=F0", Find(Of TextBox)(form, "textBox1").Text)
 
             Find(Of CheckBox)(form, "ckbReverse").Checked = True
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnReadDI")
             Assert.Equal("DI Readback=FF0F", Find(Of TextBox)(form, "textBox1").Text)
         End Using
     End Sub

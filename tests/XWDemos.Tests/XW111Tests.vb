@@ -21,22 +21,22 @@ Public Class XW111Tests
             Dim value = Find(Of TextBox)(form, "txtBDoValue")
             Dim readback = Find(Of TextBox)(form, "textBox1")
             value.Text = "0x55"
-            Assert.Null(ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Null(ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=55", readback.Text)
 
             value.Text = "FFFF"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Assert.Equal("DO Readback=FFFF", readback.Text)
 
             value.Text = "10000"
             readback.Text = ""
-            Assert.Equal("The XW111 only have 16 DO.", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("The XW111 only have 16 DO.", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("0xFFFF", value.Text)
             Assert.Equal("DO Readback=FFFF", readback.Text)
 
             value.Text = "ch1"
             readback.Text = ""
-            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=FFFF", readback.Text)
         End Using
     End Sub

@@ -20,18 +20,18 @@ Public Class XW304DemoTests
             Dim value = Find(Of TextBox)(form, "txtBDoValue")
             Dim readback = Find(Of TextBox)(form, "textBox1")
             value.Text = "0xA"
-            Assert.Null(ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Null(ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=A", readback.Text)
 
             value.Text = "10"
             readback.Text = ""
-            Assert.Equal("The XW304 only have 4 DO.", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("The XW304 only have 4 DO.", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("0xF", value.Text)
             Assert.Equal("DO Readback=A", readback.Text)
 
             value.Text = "0xG"
             readback.Text = ""
-            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=A", readback.Text)
         End Using
     End Sub
@@ -40,7 +40,7 @@ Public Class XW304DemoTests
     Public Sub DoSingleChannelSetsAndClearsItsBit()
         Using form = Open(Of Form1)()
             Find(Of TextBox)(form, "txtBDoValue").Text = "0"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Check(form, "checkBox3")
             Assert.Equal("DO Readback=8", Find(Of TextBox)(form, "textBox1").Text)
             Check(form, "checkBox0")

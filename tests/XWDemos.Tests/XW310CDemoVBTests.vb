@@ -26,7 +26,7 @@ Public Class XW310CDemoVBTests
     Public Sub WriteDoWritesAndReadsBack()
         Using form = Open(Of Form1)()
             Find(Of TextBox)(form, "txtBDoValue").Text = "0x6"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Assert.Equal("DO Readback=6", Find(Of TextBox)(form, "textBox1").Text)
         End Using
     End Sub
@@ -35,7 +35,7 @@ Public Class XW310CDemoVBTests
     Public Sub DoSingleChannelSetsAndClearsItsBit()
         Using form = Open(Of Form1)()
             Find(Of TextBox)(form, "txtBDoValue").Text = "0"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Check(form, "checkBox0")
             Assert.Equal("DO Readback=1", Find(Of TextBox)(form, "textBox1").Text)
             Check(form, "checkBox2")

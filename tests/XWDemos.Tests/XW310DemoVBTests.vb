@@ -23,7 +23,7 @@ Public Class XW310DemoVBTests
     Public Sub DoSingleChannelSetsAndClearsItsBit()
         Using form = Open(Of Form1)()
             Find(Of TextBox)(form, "txtBDoValue").Text = "0"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Check(form, "checkBox1")
             Assert.Equal("DO Readback=2", Find(Of TextBox)(form, "textBox1").Text)
             Check(form, "checkBox2")
@@ -39,22 +39,22 @@ Public Class XW310DemoVBTests
             Dim value = Find(Of TextBox)(form, "txtBDoValue")
             Dim readback = Find(Of TextBox)(form, "textBox1")
             value.Text = "0x5"
-            Assert.Null(ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Null(ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=5", readback.Text)
 
             value.Text = "3"
-            Click(form, "btnWriteDO0x55")
+            Click(form, "btnWriteDO")
             Assert.Equal("DO Readback=3", readback.Text)
 
             value.Text = "8"
             readback.Text = ""
-            Assert.Equal("The XW310C only have 3 DO.", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("The XW310C only have 3 DO.", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("0x7", value.Text)
             Assert.Equal("DO Readback=3", readback.Text)
 
             value.Text = "xyz"
             readback.Text = ""
-            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO0x55"))
+            Assert.Equal("Error Value", ClickAndAnswer(form, "btnWriteDO"))
             Assert.Equal("DO Readback=3", readback.Text)
         End Using
     End Sub
