@@ -34,7 +34,7 @@ Partial Class Form1
         Me.cmbPWM = New System.Windows.Forms.ComboBox
         Me.cmbIOMode = New System.Windows.Forms.ComboBox
         Me.cmbFunction = New System.Windows.Forms.ComboBox
-        Me.cmbGPOIPin = New System.Windows.Forms.ComboBox
+        Me.cmbGPIOPin = New System.Windows.Forms.ComboBox
         Me.label6 = New System.Windows.Forms.Label
         Me.label5 = New System.Windows.Forms.Label
         Me.label4 = New System.Windows.Forms.Label
@@ -169,20 +169,20 @@ Partial Class Form1
         Me.cmbFunction.Size = New System.Drawing.Size(92, 23)
         Me.cmbFunction.TabIndex = 32
         '
-        'cmbGPOIPin
+        'cmbGPIOPin
         '
-        Me.cmbGPOIPin.Items.Add("11")
-        Me.cmbGPOIPin.Items.Add("16")
-        Me.cmbGPOIPin.Items.Add("17")
-        Me.cmbGPOIPin.Items.Add("81")
-        Me.cmbGPOIPin.Items.Add("86")
-        Me.cmbGPOIPin.Items.Add("87")
-        Me.cmbGPOIPin.Items.Add("117")
-        Me.cmbGPOIPin.Items.Add("118")
-        Me.cmbGPOIPin.Location = New System.Drawing.Point(3, 47)
-        Me.cmbGPOIPin.Name = "cmbGPOIPin"
-        Me.cmbGPOIPin.Size = New System.Drawing.Size(92, 23)
-        Me.cmbGPOIPin.TabIndex = 31
+        Me.cmbGPIOPin.Items.Add("11")
+        Me.cmbGPIOPin.Items.Add("16")
+        Me.cmbGPIOPin.Items.Add("17")
+        Me.cmbGPIOPin.Items.Add("81")
+        Me.cmbGPIOPin.Items.Add("86")
+        Me.cmbGPIOPin.Items.Add("87")
+        Me.cmbGPIOPin.Items.Add("117")
+        Me.cmbGPIOPin.Items.Add("118")
+        Me.cmbGPIOPin.Location = New System.Drawing.Point(3, 47)
+        Me.cmbGPIOPin.Name = "cmbGPIOPin"
+        Me.cmbGPIOPin.Size = New System.Drawing.Size(92, 23)
+        Me.cmbGPIOPin.TabIndex = 31
         '
         'label6
         '
@@ -245,7 +245,7 @@ Partial Class Form1
         Me.Controls.Add(Me.cmbPWM)
         Me.Controls.Add(Me.cmbIOMode)
         Me.Controls.Add(Me.cmbFunction)
-        Me.Controls.Add(Me.cmbGPOIPin)
+        Me.Controls.Add(Me.cmbGPIOPin)
         Me.Controls.Add(Me.label6)
         Me.Controls.Add(Me.label5)
         Me.Controls.Add(Me.label4)
@@ -273,7 +273,7 @@ Partial Class Form1
     Private WithEvents cmbPWM As System.Windows.Forms.ComboBox
     Private WithEvents cmbIOMode As System.Windows.Forms.ComboBox
     Private WithEvents cmbFunction As System.Windows.Forms.ComboBox
-    Private WithEvents cmbGPOIPin As System.Windows.Forms.ComboBox
+    Private WithEvents cmbGPIOPin As System.Windows.Forms.ComboBox
     Private WithEvents label6 As System.Windows.Forms.Label
     Private WithEvents label5 As System.Windows.Forms.Label
     Private WithEvents label4 As System.Windows.Forms.Label

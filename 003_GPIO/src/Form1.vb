@@ -3,7 +3,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Preselected items keep Text parseable before the user picks anything.
-        cmbGPOIPin.SelectedIndex = 0
+        cmbGPIOPin.SelectedIndex = 0
         cmbFunction.SelectedIndex = 0
         cmbIOMode.SelectedIndex = 0
         cmbPWM.SelectedIndex = 0
@@ -11,27 +11,27 @@ Public Class Form1
     End Sub
 
     Private Sub btnOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutput.Click
-        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPOIPin.Text)
+        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPIOPin.Text)
         setGPIOOutput(GPIOpin, 1)
     End Sub
 
     Private Sub btnInput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInput.Click
-        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPOIPin.Text)
+        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPIOPin.Text)
         setGPIOInput(GPIOpin)
     End Sub
 
     Private Sub btnHigh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHigh.Click
-        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPOIPin.Text)
+        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPIOPin.Text)
         Set_GPIO_Pin_Status(GPIOpin, 1)
     End Sub
 
     Private Sub btnLow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLow.Click
-        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPOIPin.Text)
+        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPIOPin.Text)
         Set_GPIO_Pin_Status(GPIOpin, 0)
     End Sub
 
     Private Sub btnSetAlternateFun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetAlternateFun.Click
-        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPOIPin.Text)
+        Dim GPIOpin As Integer = Convert.ToInt16(cmbGPIOPin.Text)
         ' Indexes are passed unchanged, so item order sets the values: "0:Output" sends 0.
         setGPIOAltFunc(GPIOpin, cmbFunction.SelectedIndex, cmbIOMode.SelectedIndex)
 

@@ -11,7 +11,7 @@ Public Class GPIOTests
     Public Sub StartPreselectsTheFourCombos()
         Using form = Open(Of Form1)()
             Assert.Equal("GPIO_VB_demo", form.Text)
-            Assert.Equal("11", Find(Of ComboBox)(form, "cmbGPOIPin").Text)
+            Assert.Equal("11", Find(Of ComboBox)(form, "cmbGPIOPin").Text)
             Assert.Equal("0", Find(Of ComboBox)(form, "cmbFunction").Text)
             Assert.Equal("0:Output", Find(Of ComboBox)(form, "cmbIOMode").Text)
             Assert.Equal("16", Find(Of ComboBox)(form, "cmbPWM").Text)
@@ -21,7 +21,7 @@ Public Class GPIOTests
     <Fact>
     Public Sub PinDirectionFollowsTheSelectedPin()
         Using form = Open(Of Form1)()
-            Find(Of ComboBox)(form, "cmbGPOIPin").SelectedIndex = 4
+            Find(Of ComboBox)(form, "cmbGPIOPin").SelectedIndex = 4
             Assert.Contains("setGPIOOutput 86: output, level 1", ClickAndRead(form, "btnOutput"))
             Assert.Contains("setGPIOInput 86: input", ClickAndRead(form, "btnInput"))
         End Using
@@ -30,7 +30,7 @@ Public Class GPIOTests
     <Fact>
     Public Sub PinLevelFollowsTheSelectedPin()
         Using form = Open(Of Form1)()
-            Find(Of ComboBox)(form, "cmbGPOIPin").SelectedIndex = 7
+            Find(Of ComboBox)(form, "cmbGPIOPin").SelectedIndex = 7
             Assert.Matches("Set_GPIO_Pin_Status 118: \w+, level 1,", ClickAndRead(form, "btnHigh"))
             Assert.Matches("Set_GPIO_Pin_Status 118: \w+, level 0,", ClickAndRead(form, "btnLow"))
         End Using
@@ -39,7 +39,7 @@ Public Class GPIOTests
     <Fact>
     Public Sub AlternateFunctionPassesTheFunctionAndModeIndexes()
         Using form = Open(Of Form1)()
-            Find(Of ComboBox)(form, "cmbGPOIPin").SelectedIndex = 1
+            Find(Of ComboBox)(form, "cmbGPIOPin").SelectedIndex = 1
             Find(Of ComboBox)(form, "cmbFunction").SelectedIndex = 2
             Find(Of ComboBox)(form, "cmbIOMode").SelectedIndex = 1
             Assert.Matches("setGPIOAltFunc 16: .*, function 2, mode 1", ClickAndRead(form, "btnSetAlternateFun"))
