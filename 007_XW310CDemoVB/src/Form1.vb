@@ -138,16 +138,16 @@ Public Class Form1
     End Sub
 
     Private Sub button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
-        Dim fAiOutValue As Single = 0
+        Dim fAoValue As Single = 0
         Try
-            fAiOutValue = CSng(Double.Parse(Me.tBxAoValue.Text))
+            fAoValue = CSng(Double.Parse(Me.tBxAoValue.Text))
         Catch ex As Exception
             MessageBox.Show("Error Value")
             Exit Sub
         End Try
         Dim iCh As Integer = Me.comboBoxAoCh.SelectedIndex
 
-        XW310C_AnalogOut(iCh, fAiOutValue)
+        XW310C_AnalogOut(iCh, fAoValue)
     End Sub
 #End Region
 End Class
