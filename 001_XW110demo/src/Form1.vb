@@ -16,7 +16,7 @@ Public Class Form1
     Public Sub reverse(ByRef dwDI As UInteger)
         If ckbReverse.Checked = True Then
             ' Flips only the low 16 input bits, e.g. &H00F0 becomes &HFF0F.
-            dwDI = dwDI Xor &HFFFFUL
+            dwDI = dwDI Xor &HFFFFUI
         End If
     End Sub
 
